@@ -13,4 +13,11 @@ Public Class Form1
     Private Sub TableGridSizeSelector1_SelectionChanged(sender As Object, e As TableGridSizeSelectorEventArgs) Handles TableGridSizeSelector1.SelectionChanged, TableGridSizeSelectorToolStripDropDownButton1.SelectionChanged, TableGridSizeSelectorToolStripDropDownButton2.SelectionChanged
         Me.Text = sender.Name + " - Columns " + e.Columns.ToString + " Rows " + e.Rows.ToString
     End Sub
+
+    ''' <summary>
+    ''' Under Mono the toolbar keeps the second drop-down unplaced after InitializeComponent; lay it out again.
+    ''' </summary>
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ToolStrip1.PerformLayout()
+    End Sub
 End Class
