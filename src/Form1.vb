@@ -10,7 +10,7 @@ Public Class Form1
         TextBox1.Text += sender.Name + " - Columns " + e.Columns.ToString + " Rows " + e.Rows.ToString + vbNewLine
     End Sub
 
-    Private Sub TableGridSizeSelector1_SelectionChanged(sender As Object, e As TableGridSizeSelectorEventArgs) Handles TableGridSizeSelector1.SelectionChanged, TableGridSizeSelectorToolStripDropDownButton1.SelectionChanged, TableGridSizeSelectorToolStripDropDownButton2.SelectionChanged
+    Private Sub TableGridSizeSelectors_SelectionChanged(sender As Object, e As TableGridSizeSelectorEventArgs) Handles TableGridSizeSelector1.SelectionChanged, TableGridSizeSelectorToolStripDropDownButton1.SelectionChanged, TableGridSizeSelectorToolStripDropDownButton2.SelectionChanged
         Me.Text = sender.Name + " - Columns " + e.Columns.ToString + " Rows " + e.Rows.ToString
     End Sub
 
